@@ -857,9 +857,9 @@ Partial Class MainForm
         Me.BAGB.Controls.Add(Me.BiasAl)
         Me.BAGB.Controls.Add(Me.BiasAlVal)
         Me.BAGB.Controls.Add(Me.RstBa)
-        Me.BAGB.Location = New System.Drawing.Point(3, 433)
+        Me.BAGB.Location = New System.Drawing.Point(385, 212)
         Me.BAGB.Name = "BAGB"
-        Me.BAGB.Size = New System.Drawing.Size(45, 28)
+        Me.BAGB.Size = New System.Drawing.Size(124, 100)
         Me.BAGB.TabIndex = 70
         Me.BAGB.TabStop = False
         Me.BAGB.Text = "Bias Alarm (V)"
