@@ -273,7 +273,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
-        TimeSec = (Environment.TickCount - starttime) \ 1000
+        TimeSec = CInt((Environment.TickCount - starttime) / 1000)
         IO.File.AppendAllText(cheminfichier, TimeSec & ";" & CDec(SendCommand("BV?")) / 1000 & vbCrLf)
         If TotalTime.Value > 0 AndAlso TimeSec >= TotalTime.Value * 3600 Then Records_Click(sender, e)
     End Sub

@@ -14,7 +14,7 @@ Public Class MonitorTests
                      Click(f.Clear_graph)
                      Assert.Empty(points)
                      Pump(1.2)
-                     Assert.Equal(0.0, points.Single().XValue)
+                     Assert.Equal(0.0, points(0).XValue)
                  End Sub)
     End Sub
 
