@@ -791,7 +791,7 @@ Partial Class MainForm
         '
         Me.OpenFileDialog1.DefaultExt = "ini"
         Me.OpenFileDialog1.FileName = "OpenFileDialog1"
-        Me.OpenFileDialog1.Filter = """Fichiers config(*.ini)|*.ini|Tous les fichiers (*.*)|*.*"""
+        Me.OpenFileDialog1.Filter = "Fichiers config(*.ini)|*.ini|Tous les fichiers (*.*)|*.*"
         '
         'TLGB
         '

@@ -22,6 +22,25 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Sub LoadListsEveryFileUnderAllFiles()
+        WithForm(Sub(f)
+                     Dim folder As String = IO.Directory.CreateDirectory(TempFile("")).FullName
+                     IO.File.WriteAllText(IO.Path.Combine(folder, "memory.cfg"), "")
+                     f.OpenFileDialog1.InitialDirectory = folder
+                     Dim shown As String() = Nothing
+                     Later(Sub()
+                               CType(Field(f.OpenFileDialog1, "fileTypeComboBox", GetType(FileDialog)), ComboBox).SelectedIndex = 1
+                               Later(Sub()
+                                         shown = CType(Field(f.OpenFileDialog1, "mwfFileView", GetType(FileDialog)), ListView).Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
+                                         CType(Field(f.OpenFileDialog1, "cancelButton", GetType(FileDialog)), Button).PerformClick()
+                                     End Sub)
+                           End Sub)
+                     f.LoadToolStripMenuItem1.PerformClick()
+                     Assert.Equal({"memory.cfg"}, shown)
+                 End Sub)
+    End Sub
+
+    <Fact>
     Sub ExitClosesTheFormAndItsPort()
         WithForm(Sub(f)
                      Dim port As IO.Ports.SerialPort = Field(f, "CommPort")
