@@ -264,6 +264,7 @@ Partial Public Class MainForm
             Records.Text = "Records"
         ElseIf SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             cheminfichier = SaveFileDialog1.FileName
+            IO.File.WriteAllText(cheminfichier, "")
             starttime = Environment.TickCount
             Timer2.Interval = CInt(TimeVal.Value) * 1000
             Rec = True
@@ -286,6 +287,7 @@ Partial Public Class MainForm
     Private Sub StartH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartH.Click
         If SaveDialogH1H2.ShowDialog() = DialogResult.OK Then
             FichierH1H2 = SaveDialogH1H2.FileName
+            IO.File.WriteAllText(FichierH1H2, "")
             Chart2.Series(0).Points.Clear()
             Chart3.Series(0).Points.Clear()
             step_interval = 0

@@ -65,10 +65,13 @@ Module Harness
         t.Start()
     End Sub
 
-    ' Answers the file dialog that the next click opens with the path.
+    ' Answers the file dialog that the next click opens with the path, and replaces a file that exists.
     Sub Answer(ByVal dialog As FileDialog, ByVal path As String)
         Later(Sub()
                   CType(Field(dialog, "fileNameComboBox", GetType(FileDialog)), ComboBox).Text = path
+                  If TypeOf dialog Is SaveFileDialog AndAlso IO.File.Exists(path) Then
+                      Later(Sub() Application.OpenForms.Cast(Of Form).Single(Function(o) o.GetType().Name = "MessageBoxForm").Controls.OfType(Of Button).Single(Function(b) b.Text = "OK").PerformClick())
+                  End If
                   CType(Field(dialog, "openSaveButton", GetType(FileDialog)), Button).PerformClick()
               End Sub)
     End Sub

@@ -50,6 +50,7 @@ Public Class MonitorTests
                      Ask(f, "RM 1")
                      Ask(f, "BV -1250")
                      Dim path As String = TempFile(".txt")
+                     IO.File.WriteAllText(path, "an earlier record" & vbCrLf)
                      Answer(f.SaveFileDialog1, path)
                      Click(f.Records)
                      Pump(2.5)
@@ -78,6 +79,7 @@ Public Class MonitorTests
                      Assert.Same(f.TabExpert, f.TabMBC.SelectedTab)
                      f.TimerH.Interval = 10
                      Dim path As String = TempFile(".txt")
+                     IO.File.WriteAllText(path, "an earlier sweep" & vbCrLf)
                      Answer(f.SaveDialogH1H2, path)
                      Click(f.StartH)
                      Assert.False(f.StartH.Enabled)
@@ -89,6 +91,7 @@ Public Class MonitorTests
                      Assert.Equal(21, f.Chart3.Series(0).Points.Count)
                      Dim lines As String() = IO.File.ReadAllLines(path)
                      Assert.Equal({"-10000;0;50", "-5000;0;-50", "0;0;50", "10000;0;50"}, {lines(0), lines(5), lines(10), lines(20)})
+                     Assert.Equal(21, lines.Length)
                  End Sub)
     End Sub
 
