@@ -239,13 +239,22 @@ Partial Public Class MainForm
         Clear.Visible = False
     End Sub
 
+    ''' <summary>
+    ''' Each timer's tick stops its timer and hands a failure to OnThreadException itself, so that a
+    ''' device that stops answering gives one message, and does not end the program under Mono.
+    ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim bias As Decimal = CDec(SendCommand("BV?")) / 1000
-        LblDB.Text = bias & " V"
-        DC_lbl.Text = "DC BIAS : " & bias & " V"
-        Chart1.Series("Series1").Points.AddXY(time, bias)
-        time += 1
-        RstBa.Visible = SendCommand("AL?") = "1"
+        Try
+            Dim bias As Decimal = CDec(SendCommand("BV?")) / 1000
+            LblDB.Text = bias & " V"
+            DC_lbl.Text = "DC BIAS : " & bias & " V"
+            Chart1.Series("Series1").Points.AddXY(time, bias)
+            time += 1
+            RstBa.Visible = SendCommand("AL?") = "1"
+        Catch ex As Exception
+            Timer1.Stop()
+            OnThreadException(sender, New ThreadExceptionEventArgs(ex))
+        End Try
     End Sub
 
     Private Sub Clear_graph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clear_graph.Click
@@ -274,9 +283,14 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
-        TimeSec = CInt((Environment.TickCount - starttime) / 1000)
-        IO.File.AppendAllText(cheminfichier, TimeSec & ";" & CDec(SendCommand("BV?")) / 1000 & vbCrLf)
-        If TotalTime.Value > 0 AndAlso TimeSec >= TotalTime.Value * 3600 Then Records_Click(sender, e)
+        Try
+            TimeSec = CInt((Environment.TickCount - starttime) / 1000)
+            IO.File.AppendAllText(cheminfichier, TimeSec & ";" & CDec(SendCommand("BV?")) / 1000 & vbCrLf)
+            If TotalTime.Value > 0 AndAlso TimeSec >= TotalTime.Value * 3600 Then Records_Click(sender, e)
+        Catch ex As Exception
+            Records_Click(sender, e)
+            OnThreadException(sender, New ThreadExceptionEventArgs(ex))
+        End Try
     End Sub
 
     Private Sub ExpertToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpertToolStripMenuItem.Click
@@ -299,10 +313,17 @@ Partial Public Class MainForm
     Private Sub TimerH_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerH.Tick
         ' step_interval counts the steps of the sweep, from -10000 mV upward.
         Dim v As Integer = -10000 + step_interval * CInt(Step_Bias.Value)
-        Dim h As String() = SendCommand("H " & v).Split(";"c)
-        Chart2.Series(0).Points.AddXY(v, CInt(h(0)))
-        Chart3.Series(0).Points.AddXY(v, CInt(h(1)))
-        IO.File.AppendAllText(FichierH1H2, v & ";" & h(0) & ";" & h(1) & vbCrLf)
+        Try
+            Dim h As String() = SendCommand("H " & v).Split(";"c)
+            Chart2.Series(0).Points.AddXY(v, CInt(h(0)))
+            Chart3.Series(0).Points.AddXY(v, CInt(h(1)))
+            IO.File.AppendAllText(FichierH1H2, v & ";" & h(0) & ";" & h(1) & vbCrLf)
+        Catch ex As Exception
+            TimerH.Stop()
+            StartH.Enabled = True
+            OnThreadException(sender, New ThreadExceptionEventArgs(ex))
+            Return
+        End Try
         step_interval += 1
         If v + Step_Bias.Value > 10000 Then
             TimerH.Stop()

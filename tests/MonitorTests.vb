@@ -95,4 +95,39 @@ Public Class MonitorTests
                  End Sub)
     End Sub
 
+    <Fact>
+    Sub TheTimersStopWithOneMessageEachWhenTheDeviceStopsAnswering()
+        WithForm(Sub(f)
+                     Dim device As Process = Port("/dev/ttyUSB3", "mono " & IO.Path.Combine(Root, "stubs/Device/bin/Debug/net48/Device.exe"))
+                     Dim boxes As New HashSet(Of Form)
+                     Dim closer As New Timer With {.Interval = 100}
+                     Try
+                         f.ReloadCOMToolStripMenuItem.PerformClick()
+                         f.ComboBox1.SelectedItem = "/dev/ttyUSB3"
+                         f.CheckModemsButton.PerformClick()
+                         Answer(f.SaveFileDialog1, TempFile(".txt"))
+                         Click(f.Records)
+                         f.ExpertToolStripMenuItem.PerformClick()
+                         f.TimerH.Interval = 500
+                         Answer(f.SaveDialogH1H2, TempFile(".txt"))
+                         Click(f.StartH)
+                     Finally
+                         [End](device)
+                     End Try
+                     AddHandler closer.Tick, Sub()
+                                                 For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType().Name = "MessageBoxForm").ToList()
+                                                     boxes.Add(box)
+                                                     box.Close()
+                                                 Next
+                                             End Sub
+                     closer.Start()
+                     Pump(4)
+                     closer.Stop()
+                     Assert.Equal(3, boxes.Count)
+                     Assert.False(f.Timer1.Enabled Or f.Timer2.Enabled Or f.TimerH.Enabled)
+                     Assert.True(f.StartH.Enabled)
+                     Assert.Equal("Records", f.Records.Text)
+                 End Sub)
+    End Sub
+
 End Class
