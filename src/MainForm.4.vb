@@ -284,7 +284,8 @@ Partial Public Class MainForm
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Try
-            TimeSec = CInt((Environment.TickCount - starttime) / 1000)
+            ' The tick count wraps every 49.7 days; the mask keeps the elapsed time right across it.
+            TimeSec = CInt(((Environment.TickCount - CLng(starttime)) And &HFFFFFFFFL) / 1000)
             IO.File.AppendAllText(cheminfichier, TimeSec & ";" & CDec(SendCommand("BV?")) / 1000 & vbCrLf)
             If TotalTime.Value > 0 AndAlso TimeSec >= TotalTime.Value * 3600 Then Records_Click(sender, e)
         Catch ex As Exception
