@@ -55,7 +55,7 @@ Public Class FileTests
         WithForm(Sub(f)
                      Dim text As String = Nothing
                      Later(Sub()
-                               Dim box As Form = Application.OpenForms.Cast(Of Form).Single(Function(o) o.GetType().Name = "MessageBoxForm")
+                               Dim box As Form = MessageBoxes().Single()
                                text = Field(box, "msgbox_text")
                                box.Close()
                            End Sub)

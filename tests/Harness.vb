@@ -70,11 +70,16 @@ Module Harness
         Later(Sub()
                   CType(Field(dialog, "fileNameComboBox", GetType(FileDialog)), ComboBox).Text = path
                   If TypeOf dialog Is SaveFileDialog AndAlso IO.File.Exists(path) Then
-                      Later(Sub() Application.OpenForms.Cast(Of Form).Single(Function(o) o.GetType().Name = "MessageBoxForm").Controls.OfType(Of Button).Single(Function(b) b.Text = "OK").PerformClick())
+                      Later(Sub() MessageBoxes().Single().Controls.OfType(Of Button).Single(Function(b) b.Text = "OK").PerformClick())
                   End If
                   CType(Field(dialog, "openSaveButton", GetType(FileDialog)), Button).PerformClick()
               End Sub)
     End Sub
+
+    ' The message boxes that are open.
+    Function MessageBoxes() As List(Of Form)
+        Return Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType().Name = "MessageBoxForm").ToList()
+    End Function
 
     Function TempFile(ByVal extension As String) As String
         Return IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & extension)

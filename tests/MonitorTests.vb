@@ -115,7 +115,7 @@ Public Class MonitorTests
                          [End](device)
                      End Try
                      AddHandler closer.Tick, Sub()
-                                                 For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType().Name = "MessageBoxForm").ToList()
+                                                 For Each box As Form In MessageBoxes()
                                                      boxes.Add(box)
                                                      box.Close()
                                                  Next
