@@ -31,7 +31,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' All four tab pages start disabled.
         TabSettings.Enabled = False
@@ -74,7 +74,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub Form1_close(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing
         Timer1.Stop()
         Timer2.Stop()
         TimerH.Stop()
