@@ -23,10 +23,9 @@ Partial Public Class MainForm
     Public Sub UnhandledExceptionEventRaised(ByVal sender As Object, ByVal e As System.UnhandledExceptionEventArgs)
         ' Only terminating exceptions get a message box. ExceptionObject is typed Object and need
         ' not be an Exception, so ToString is used rather than Message.
-        If e.IsTerminating = True Then
+        If e.IsTerminating Then
 
-            Dim ex As Object = e.ExceptionObject
-            Windows.Forms.MessageBox.Show(ex.ToString())
+            Windows.Forms.MessageBox.Show(e.ExceptionObject.ToString())
 
         End If
     End Sub
