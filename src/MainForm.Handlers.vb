@@ -45,7 +45,7 @@ Partial Public Class MainForm
             TabMBC.TabPages.Remove(TabUsine)
             ' ReadLine and WriteLine use NewLine as the line terminator, so device replies must
             ' end with CR or a ReadLine waits until the timeout.
-            CommPort.NewLine = Chr(13)  ' Vysila retezec ukonceny CR (Carriage Return = chr(13))
+            CommPort.NewLine = vbCr  ' Vysila retezec ukonceny CR (Carriage Return = chr(13))
             ' A read or write that waits longer than 500 ms throws TimeoutException instead of
             ' blocking the form's thread.
             CommPort.ReadTimeout = 500      ' Nastavuje cas vyprseni z time-outu na 500 ms
